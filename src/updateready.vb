@@ -1,0 +1,40 @@
+Partial Public Class updateready
+    Private closedbyuser As Boolean
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler OK_Button.Click, AddressOf OK_Button_Click
+    End Sub
+
+    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        actual_ver.Text = String.Format(My.Application.Info.Version.ToString)
+        new_ver.Text = Form1.novaverze
+        new_news.Text = Form1.novinky
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles No_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Later_Button.Click
+        Form1.updater.Interval = 1800000
+        closedbyuser = True
+        Me.Close()
+    End Sub
+
+    Private Sub updateready_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        If closedbyuser = False Then
+            Form1.update_ne = True
+            Exit Sub
+        Else
+            closedbyuser = False
+        End If
+    End Sub
+End Class
