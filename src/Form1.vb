@@ -886,7 +886,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Opens the download page, starts the cleanup thread and then ends at once.
     ''' </summary>
-    Private Sub instantupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles instantupdate.Click
+    Friend Sub instantupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles instantupdate.Click
         Try
             Process.Start("http://selrevan.cz/page.php?25")
         Catch ex As Exception

@@ -12,6 +12,14 @@ Partial Public Class updateready
         new_news.Text = Form1.novinky
     End Sub
 
+    ''' <summary>
+    ''' Yes leads to the page with the new version and ends the program, the same path as Form1's
+    ''' instantupdate button.
+    ''' </summary>
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Form1.instantupdate_Click(sender, e)
+    End Sub
+
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
