@@ -1,0 +1,59 @@
+Imports System.IO
+
+''' <summary>The jobs that end the program, each run in a child process of its own.</summary>
+Public Class ChildTests
+    Private Shared ReadOnly Uxsms As String = Path.Combine(Harness.Dir, "bin", "uxsms.state")
+
+    ''' <summary>
+    ''' Under the runtime copy, what the program launches runs under the program's name too, and a
+    ''' copy started meanwhile would find itself already running: so each test waits for those to end.
+    ''' </summary>
+    <SetUp>
+    Public Sub NoPrograms()
+        Harness.KillHelpers()
+        Assert.That(WaitFor(Function() Process.GetProcessesByName("D3Dbooster").Length = 0), "a program still runs")
+    End Sub
+
+    <TearDown>
+    Public Sub EndHelpers()
+        Harness.KillHelpers()
+    End Sub
+
+    Private Shared Function Helpers() As Integer
+        Return Process.GetProcessesByName("D3DOverrider").Length
+    End Function
+
+    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 100
+            If condition() Then Return True
+            Threading.Thread.Sleep(200)
+        Next
+        Return False
+    End Function
+
+    <Test>
+    Public Sub ExitDeletesTheDirect3DValuesEndsTheHelperAndStartsAeroAgain()
+        Using program As New Child(Child.Value("Language", "English") & Child.Value("KillAero", 1) & Child.Value("CheckUpdates", 0))
+            Assert.That(WaitFor(Function() Helpers() > 0 AndAlso File.Exists(Uxsms) AndAlso File.ReadAllText(Uxsms) = "stopped"), "start-up")
+            Child.Click(466, 370)
+            Child.Keys("D3Dbooster: Exit", "shift+Tab space")
+            Assert.That(program.Ended(), "the program did not end")
+            Assert.That(program.Values("SOFTWARE\Microsoft\Direct3D"), [Does].Not.Contain("Disable").And.Not.Contain("Only"))
+            Assert.That(WaitFor(Function() Helpers() = 0), "the helper still runs")
+            Assert.That(WaitFor(Function() File.ReadAllText(Uxsms) = "running"), "uxsms was not started")
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub DirectXUpdateRunsTheInstallerAndEnds()
+        Dim log As String = Path.Combine(Harness.Dir, "dxwebsetup.log")
+        File.Delete(log)
+        Using program As New Child(Child.Value("Language", "English") & Child.Value("CheckUpdates", 0))
+            Child.Click(91, 250)
+            Child.Keys("D3Dbooster 5.1", "Tab Tab space")
+            Child.Keys("D3Dbooster: DirectX update", "shift+Tab space")
+            Assert.That(program.Ended(), "the program did not end")
+            Assert.That(WaitFor(Function() File.Exists(log)), "dxwebsetup.exe did not run")
+        End Using
+    End Sub
+End Class
