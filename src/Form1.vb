@@ -122,6 +122,7 @@ Partial Public Class Form1
 
 
         Call OptimizeTask() 'SPUSTÍ CELÝ PROCES OPTIMALIZACE PO SPUŠTĚNÍ
+        Dialog2.Show()
     End Sub
     ''' <summary>
     ''' Only a user close becomes hide-to-tray. Shutdown and other close reasons go through, and
