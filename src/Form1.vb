@@ -351,7 +351,8 @@ Partial Public Class Form1
             minstart = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\D3Dbooster", _
             "MinimizeOnStart", 0)
             ' Form1_Resize turns Minimized straight back into Normal, so hiding here depends on
-            ' Visible and ShowInTaskbar. Setting the box also runs
+            ' Visible and ShowInTaskbar; showing the form after Load makes it visible again, so
+            ' Form1_Shown hides it once more. Setting the box also runs
             ' minimizeonstart_CheckedChanged_2, which writes the same value back.
             If minstart Then
                 Me.minimizeonstart.Checked = True
@@ -915,7 +916,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-
+        If minstart Then Me.Visible = False
     End Sub
 
     Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
