@@ -32,9 +32,9 @@ Public Class Child
         Return If(File.Exists(soubor), File.ReadAllText(soubor), "")
     End Function
 
-    ''' <summary>Waits for the window with this title and gives it the keyboard.</summary>
+    ''' <summary>Waits for the window whose title matches and gives it the keyboard.</summary>
     Public Shared Function Focus(ByVal title As String) As String
-        Dim id As String = Xdo("search --sync --name ""^" & title & "$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
+        Dim id As String = Xdo("search --sync --name """ & title & """").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).FirstOrDefault()
         Assert.That(id, [Is].Not.Null, "no window " & title)
         Xdo("windowraise " & id)
         Xdo("windowfocus --sync " & id)
@@ -48,13 +48,16 @@ Public Class Child
 
     ''' <summary>Clicks the main window at a point given in its designer's coordinates.</summary>
     Public Shared Sub Click(ByVal x As Integer, ByVal y As Integer)
-        Dim id As String = Focus("D3Dbooster 5.1")
+        Dim id As String = Focus("^D3Dbooster 5.1$")
         ' The form is scaled to the font, across and down apart.
         Dim rozmer As String() = Xdo("getwindowgeometry --shell " & id).Split({vbLf, "="}, StringSplitOptions.None)
         Dim sirka As Integer = CInt(rozmer(Array.IndexOf(rozmer, "WIDTH") + 1))
         Dim vyska As Integer = CInt(rozmer(Array.IndexOf(rozmer, "HEIGHT") + 1))
         Xdo(String.Format("mousemove --window {0} {1} {2}", id, x * sirka \ 629, y * vyska \ 393))
         Xdo("click 1")
+        ' The pointer is put out of the way: Mono sends its moves to windows of this process that
+        ' are already gone.
+        Xdo("mousemove 0 0")
     End Sub
 
     Public Function Ended() As Boolean

@@ -36,7 +36,7 @@ Public Class ChildTests
         Using program As New Child(Child.Value("Language", "English") & Child.Value("KillAero", 1) & Child.Value("CheckUpdates", 0))
             Assert.That(WaitFor(Function() Helpers() > 0 AndAlso File.Exists(Uxsms) AndAlso File.ReadAllText(Uxsms) = "stopped"), "start-up")
             Child.Click(466, 370)
-            Child.Keys("D3Dbooster: Exit", "shift+Tab space")
+            Child.Keys("^D3Dbooster: Exit$", "shift+Tab space")
             Assert.That(program.Ended(), "the program did not end")
             Assert.That(program.Values("SOFTWARE\Microsoft\Direct3D"), [Does].Not.Contain("Disable").And.Not.Contain("Only"))
             Assert.That(WaitFor(Function() Helpers() = 0), "the helper still runs")
@@ -50,10 +50,38 @@ Public Class ChildTests
         File.Delete(log)
         Using program As New Child(Child.Value("Language", "English") & Child.Value("CheckUpdates", 0))
             Child.Click(91, 250)
-            Child.Keys("D3Dbooster 5.1", "Tab Tab space")
-            Child.Keys("D3Dbooster: DirectX update", "shift+Tab space")
+            Child.Keys("^D3Dbooster 5.1$", "Tab Tab space")
+            Child.Keys("^D3Dbooster: DirectX update$", "shift+Tab space")
             Assert.That(program.Ended(), "the program did not end")
             Assert.That(WaitFor(Function() File.Exists(log)), "dxwebsetup.exe did not run")
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub SecondCopyWarnsAndEndsWhileTheFirstGoesOn()
+        Using prvni As New Child(Child.Value("Language", "English"))
+            Child.Focus("^D3Dbooster 5.1$")
+            Using druha As New Child(Child.Value("Language", "English"))
+                Child.Keys("/ warning$", "Return")
+                Assert.That(druha.Ended(), "the second copy did not end")
+            End Using
+            Assert.That(prvni.Program.HasExited, [Is].False)
+        End Using
+    End Sub
+
+    <TestCase("version=5.1.0.0", "version=5.0.0.0")>
+    <TestCase("revision=CH01", "revision=CH02")>
+    <TestCase("check=0x215", "check=0x216")>
+    Public Sub BadLanguageFileGivesTheCriticalMessageAndEnds(ByVal good As String, ByVal bad As String)
+        Dim slozka As String = Path.Combine(Harness.Root, "bad")
+        Directory.CreateDirectory(slozka)
+        For Each soubor In Directory.GetFiles(Harness.Dir, "D3Dbooster*").Concat(Directory.GetFiles(Harness.Dir, "System.*.dll"))
+            File.Copy(soubor, Path.Combine(slozka, Path.GetFileName(soubor)), True)
+        Next
+        File.WriteAllText(Path.Combine(slozka, "Language.dat"), File.ReadAllText(Path.Combine(Harness.Dir, "Language.dat")).Replace(good, bad))
+        Using program As New Child(Child.Value("Language", "English"), slozka)
+            Child.Keys("/ Critical error$", "Return")
+            Assert.That(program.Ended(), "the program did not end")
         End Using
     End Sub
 End Class

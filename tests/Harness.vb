@@ -34,6 +34,9 @@ Public Class Harness
 
     <OneTimeTearDown>
     Public Sub StopAll()
+        ' A launch that was under way when the last test ended comes in late.
+        Threading.Thread.Sleep(2000)
+        KillHelpers()
         web.Kill()
         Directory.Delete(Root, True)
     End Sub
@@ -113,6 +116,11 @@ Public MustInherit Class ProgramTest
                                    Next
                                End Sub
         timer.Start()
+    End Sub
+
+    ''' <summary>Raises one of the control's own events, as a click or double click on it does.</summary>
+    Protected Shared Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
     ''' <summary>Answers a message box with this title.</summary>
