@@ -87,16 +87,14 @@ Public Class ChildTests
 
     <Test>
     Public Sub UpdateYesEndsTheProgram()
-        Dim ini As String = Path.Combine(Harness.Www, "selrevan.cz", "update_info", "d3dboostercheck.ini")
-        Directory.CreateDirectory(Path.GetDirectoryName(ini))
-        File.WriteAllText(ini, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf)
+        File.WriteAllText(Harness.UpdateFile, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf)
         Try
             Using program As New Child(Child.Value("Language", "English"))
                 Child.Keys("^D3Dbooster: update!$", "space")
                 Assert.That(program.Ended(), "the program did not end")
             End Using
         Finally
-            File.Delete(ini)
+            File.Delete(Harness.UpdateFile)
         End Try
     End Sub
 End Class

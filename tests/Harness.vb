@@ -12,6 +12,7 @@ Public Class Harness
     Public Shared Root As String
     Public Shared Www As String
     Public Shared Proxy As String
+    Public Shared UpdateFile As String
     Private Shared web As Process
 
     <OneTimeSetUp>
@@ -20,6 +21,8 @@ Public Class Harness
         Www = Path.Combine(Root, "www")
         Directory.CreateDirectory(Path.Combine(Www, "www.google.com"))
         File.WriteAllText(Path.Combine(Www, "www.google.com", "index.html"), "probe")
+        UpdateFile = Path.Combine(Www, "selrevan.cz", "update_info", "d3dboostercheck.ini")
+        Directory.CreateDirectory(Path.GetDirectoryName(UpdateFile))
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Root, "registry"))
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Dir, "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim volny As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0)

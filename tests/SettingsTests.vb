@@ -38,9 +38,7 @@ Public Class CheckUpdatesTests
 
     <Test>
     Public Sub OffConfirmedStoresZeroHidesTheUpdateButtonAndStopsTheTimers()
-        Dim ini As String = Path.Combine(Harness.Www, "selrevan.cz", "update_info", "d3dboostercheck.ini")
-        Directory.CreateDirectory(Path.GetDirectoryName(ini))
-        File.WriteAllText(ini, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf)
+        File.WriteAllText(Harness.UpdateFile, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf)
         Try
             Dim dialog As Boolean = False
             WhenShown("D3Dbooster: update!", Sub(u)
@@ -55,7 +53,7 @@ Public Class CheckUpdatesTests
             Assert.That(f.instantupdate.Visible, [Is].False)
             Assert.That(f.updater.Enabled Or f.updater_downloader.Enabled, [Is].False)
         Finally
-            File.Delete(ini)
+            File.Delete(Harness.UpdateFile)
         End Try
     End Sub
 End Class

@@ -4,17 +4,14 @@ Imports Microsoft.Win32
 Public Class UpdateTests
     Inherits ProgramTest
 
-    Private Shared ReadOnly Ini As String = Path.Combine(Harness.Www, "selrevan.cz", "update_info", "d3dboostercheck.ini")
-
     <SetUp>
     Public Sub OfferVersion52()
-        Directory.CreateDirectory(Path.GetDirectoryName(Ini))
-        File.WriteAllText(Ini, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf & "news=Opravy chyb." & vbLf & "news_English=Bug fixes." & vbLf)
+        File.WriteAllText(Harness.UpdateFile, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf & "news=Opravy chyb." & vbLf & "news_English=Bug fixes." & vbLf)
     End Sub
 
     <TearDown>
     Public Sub NoUpdateFile()
-        File.Delete(Ini)
+        File.Delete(Harness.UpdateFile)
     End Sub
 
     <Test>
@@ -56,7 +53,7 @@ Public Class UpdateTests
 
     <Test>
     Public Sub NoUpdateFileOffersNoUpdate()
-        File.Delete(Ini)
+        File.Delete(Harness.UpdateFile)
         Dim f = Start()
         Assert.That(Pump(Function() f.novaverze IsNot Nothing))
         Assert.That(f.novaverze, [Is].EqualTo("5.1.0.0"))
