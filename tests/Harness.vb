@@ -11,7 +11,6 @@ Public Class Harness
     Public Shared ReadOnly Dir As String = AppDomain.CurrentDomain.BaseDirectory
     Public Shared Root As String
     Public Shared Www As String
-    Public Shared Proxy As String
     Public Shared UpdateFile As String
     Private Shared web As Process
 
@@ -30,8 +29,7 @@ Public Class Harness
         Dim port As Integer = CType(volny.LocalEndpoint, System.Net.IPEndPoint).Port
         volny.Stop()
         web = Process.Start("mono", String.Format("""{0}"" {1} ""{2}""", Path.Combine(Dir, "web", "web.exe"), port, Www))
-        Proxy = "http://localhost:" & port & "/"
-        Environment.SetEnvironmentVariable("http_proxy", Proxy)
+        Environment.SetEnvironmentVariable("http_proxy", "http://localhost:" & port & "/")
         Threading.Thread.Sleep(1000)
     End Sub
 
