@@ -13,6 +13,10 @@ Public Class HelperTests
         Assert.That(Pump(Function() f.ovr_status.Text = "Running" AndAlso Helpers().Length > 0), "not running")
         Assert.That(f.ovr_status.ForeColor, [Is].EqualTo(Color.Lime))
         Dim prvni = Helpers()
+        ' Past one watchdog round the same single helper still runs.
+        Pump(Function() False, 11)
+        Assert.That(Helpers(), [Is].EqualTo(prvni).And.Length.EqualTo(1))
+        Assert.That(f.ovr_status.Text, [Is].EqualTo("Running"))
         Harness.KillHelpers()
         Assert.That(Pump(Function() Helpers().Except(prvni).Any()), "not launched again")
         Assert.That(Pump(Function() f.ovr_status.Text = "Running"))
