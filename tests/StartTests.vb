@@ -29,6 +29,7 @@ Public Class LanguageTests
         Dim f = Start(Nothing)
         Assert.That(zeptal, "the language dialog did not ask")
         Assert.That(Registry.GetValue(APP, "Language", Nothing), [Is].EqualTo("Czech"))
+        Assert.That(f.lng_select.SelectedItem, [Is].EqualTo("Čeština"))
         Assert.That(f.opt_pan_label.Text, [Is].EqualTo("Optimalizace rozhraní DirectX"))
         Assert.That(f.reg_status.Text, [Is].EqualTo("V pořádku"))
     End Sub
