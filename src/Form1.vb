@@ -107,6 +107,9 @@ Partial Public Class Form1
         End Get
     End Property
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again each time the window's handle is recreated, as a ShowInTaskbar
+        ' change does (on exit, on restore from the tray); the start-up runs once.
+        RemoveHandler MyBase.Load, AddressOf Form1_Load
         If AlreadyRunning() Then
             MessageBox.Show("Program je již spuštěn. / Program si already running!", _
                             "D3Dbooster: upozornění / warning", _

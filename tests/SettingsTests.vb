@@ -70,6 +70,9 @@ Public Class WindowTests
         Pump(Function() f.Visible, 1)
         Assert.That(f.Visible, [Is].False)
         Assert.That(f.NotifyIcon1.Visible)
+        ' Hiding to the tray does not run the start-up again: one helper is launched.
+        Assert.That(Pump(Function() f.ovr_status.Text = "Running"))
+        Assert.That(Process.GetProcessesByName("D3DOverrider"), Has.Length.EqualTo(1))
     End Sub
 
     <Test>
