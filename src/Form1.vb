@@ -432,7 +432,8 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Undoes the Direct3D values, ends every helper process and then stops the whole program with
-    ''' End. It is started on a background thread from each exit path.
+    ''' End. The Exit button and the tray's exit run it on the window's thread; the other exit paths
+    ''' start it on a background thread.
     ''' </summary>
     Public Sub kompletkonec()
         Dim d3d0counter As Integer = 0
@@ -509,15 +510,14 @@ Partial Public Class Form1
                 startaeronow.IsBackground = True
                 startaeronow.Start()
             End If
-            ' kompletkonec ends the program itself; the window is only put out of sight meanwhile.
-            endeall = New System.Threading.Thread(AddressOf kompletkonec)
-            endeall.IsBackground = True
-            endeall.Start()
+            ' The window is put out of sight, then kompletkonec ends the program on this thread:
+            ' under Mono, End on another thread while this one works on the window can hold the
+            ' exit up for 40 seconds.
             Me.Activate()
             NotifyIcon1.Visible = False
             Me.ShowInTaskbar = False
             Me.WindowState = FormWindowState.Minimized
-
+            kompletkonec()
         End If
     End Sub
 
@@ -577,12 +577,10 @@ Partial Public Class Form1
                 startaeronow.IsBackground = True
                 startaeronow.Start()
             End If
-            endeall = New System.Threading.Thread(AddressOf kompletkonec)
-            endeall.IsBackground = True
-            endeall.Start()
+            ' As in closeall_Click, kompletkonec ends the program on this thread.
             NotifyIcon1.Visible = False
             Me.WindowState = FormWindowState.Minimized
-
+            kompletkonec()
         End If
 
     End Sub
