@@ -5,8 +5,9 @@ Public Class ChildTests
     Private Shared ReadOnly Uxsms As String = Path.Combine(Harness.Dir, "bin", "uxsms.state")
 
     ''' <summary>
-    ''' Under the runtime copy, what the program launches runs under the program's name too, and a
-    ''' copy started meanwhile would find itself already running: so each test waits for those to end.
+    ''' Under the runtime copy, the managed stand-ins the program launches (net, dxwebsetup) run under
+    ''' the program's name too, and a copy started meanwhile would find itself already running: so
+    ''' each test waits for those to end.
     ''' </summary>
     <SetUp>
     Public Sub NoPrograms()
