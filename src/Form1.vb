@@ -432,8 +432,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Undoes the Direct3D values, ends every helper process and then stops the whole program with
-    ''' End. The Exit button and the tray's exit run it on the window's thread; the other exit paths
-    ''' start it on a background thread.
+    ''' End. Every exit path runs it on the window's thread.
     ''' </summary>
     Public Sub kompletkonec()
         Dim d3d0counter As Integer = 0
@@ -887,7 +886,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Opens the download page, starts the cleanup thread and then ends at once.
+    ''' Opens the download page, then cleans up and ends through kompletkonec.
     ''' </summary>
     Friend Sub instantupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles instantupdate.Click
         Try
@@ -903,11 +902,9 @@ Partial Public Class Form1
         End If
 
 
-        endeall = New System.Threading.Thread(AddressOf kompletkonec)
-        endeall.IsBackground = True
-        endeall.Start()
+        ' As in closeall_Click, kompletkonec cleans up and ends the program on this thread.
         NotifyIcon1.Visible = False
-        End
+        kompletkonec()
 
     End Sub
 
@@ -936,14 +933,12 @@ Partial Public Class Form1
                 startaeronow.IsBackground = True
                 startaeronow.Start()
             End If
-            endeall = New System.Threading.Thread(AddressOf kompletkonec)
-            endeall.IsBackground = True
-            endeall.Start()
+            ' As in closeall_Click, kompletkonec cleans up and ends the program on this thread.
             NotifyIcon1.Visible = False
             Me.ShowInTaskbar = True
             Me.WindowState = FormWindowState.Normal
             Me.Activate()
-            End
+            kompletkonec()
         End If
 
     End Sub
@@ -1252,14 +1247,12 @@ Partial Public Class Form1
                 startaeronow.IsBackground = True
                 startaeronow.Start()
             End If
-            endeall = New System.Threading.Thread(AddressOf kompletkonec)
-            endeall.IsBackground = True
-            endeall.Start()
+            ' As in closeall_Click, kompletkonec cleans up and ends the program on this thread.
             NotifyIcon1.Visible = False
             Me.ShowInTaskbar = True
             Me.WindowState = FormWindowState.Normal
             Me.Activate()
-            End
+            kompletkonec()
         End If
     End Sub
 

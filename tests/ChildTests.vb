@@ -39,22 +39,34 @@ Public Class ChildTests
             Child.Click(466, 370)
             Child.Keys("^D3Dbooster: Exit$", "shift+Tab space")
             Assert.That(program.Ended(), "the program did not end")
-            Assert.That(program.Values("SOFTWARE\Microsoft\Direct3D"), [Does].Not.Contain("Disable").And.Not.Contain("Only"))
-            Assert.That(WaitFor(Function() Helpers() = 0), "the helper still runs")
+            CleanedUp(program)
             Assert.That(WaitFor(Function() File.ReadAllText(Uxsms) = "running"), "uxsms was not started")
         End Using
     End Sub
 
+    ''' <summary>The helper runs and the Direct3D values are stored.</summary>
+    Private Shared Function StartedUp(ByVal program As Child) As Boolean
+        Return WaitFor(Function() Helpers() > 0 AndAlso program.Values("SOFTWARE\Microsoft\Direct3D").Contains("SoftwareOnly"))
+    End Function
+
+    ''' <summary>The program cleaned up as it ended: no Direct3D value is left and no helper runs.</summary>
+    Private Shared Sub CleanedUp(ByVal program As Child)
+        Assert.That(program.Values("SOFTWARE\Microsoft\Direct3D"), [Does].Not.Contain("Disable").And.Not.Contain("Only"))
+        Assert.That(WaitFor(Function() Helpers() = 0), "the helper still runs")
+    End Sub
+
     <Test>
-    Public Sub DirectXUpdateRunsTheInstallerAndEnds()
+    Public Sub DirectXUpdateRunsTheInstallerCleansUpAndEnds()
         Dim log As String = Path.Combine(Harness.Dir, "dxwebsetup.log")
         File.Delete(log)
         Using program As New Child(Child.Value("Language", "English") & Child.Value("CheckUpdates", 0))
+            Assert.That(StartedUp(program), "start-up")
             Child.Click(91, 250)
             Child.Keys("^D3Dbooster 5.1$", "Tab Tab space")
             Child.Keys("^D3Dbooster: DirectX update$", "shift+Tab space")
             Assert.That(program.Ended(), "the program did not end")
             Assert.That(WaitFor(Function() File.Exists(log)), "dxwebsetup.exe did not run")
+            CleanedUp(program)
         End Using
     End Sub
 
@@ -87,12 +99,14 @@ Public Class ChildTests
     End Sub
 
     <Test>
-    Public Sub UpdateYesEndsTheProgram()
+    Public Sub UpdateYesCleansUpAndEndsTheProgram()
         File.WriteAllText(Harness.UpdateFile, "[Setting]" & vbLf & "version=5.2.0.0" & vbLf)
         Try
             Using program As New Child(Child.Value("Language", "English"))
+                Assert.That(StartedUp(program), "start-up")
                 Child.Keys("^D3Dbooster: update!$", "space")
                 Assert.That(program.Ended(), "the program did not end")
+                CleanedUp(program)
             End Using
         Finally
             File.Delete(Harness.UpdateFile)
