@@ -760,7 +760,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Waits for each running helper process to exit, one after another. ovrrun drops to False at
-    ''' the first exit. Any exception is treated as the helper having stopped.
+    ''' the first exit, or at once when none runs. Any exception is treated as the helper having
+    ''' stopped.
     ''' </summary>
     Private Sub controlhelper()
         Dim d3d0counter As Integer = 0
@@ -781,6 +782,9 @@ Partial Public Class Form1
             If d3d0counter > 0 Then
                 Exit Sub
             End If
+            ' No helper runs any more, so it is taken as stopped too.
+            ovrrun = False
+            helperbezi = False
         Catch ex As Exception
 
             ovrrun = False

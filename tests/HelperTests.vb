@@ -23,6 +23,15 @@ Public Class HelperTests
     End Sub
 
     <Test>
+    Public Sub HelperThatExitsBeforeItIsWatchedIsLaunchedAgain()
+        Start()
+        Assert.That(Pump(Function() Helpers().Length > 0), "not launched")
+        Dim prvni = Helpers()
+        Harness.KillHelpers()
+        Assert.That(Pump(Function() Helpers().Except(prvni).Any()), "not launched again")
+    End Sub
+
+    <Test>
     Public Sub MissingHelperGivesUpAfterFourTriesWithARedStatusAndTheCriticalMessage()
         Dim slozka As String = Path.Combine(Harness.Dir, "D3DOverrider")
         Directory.Move(slozka, slozka & ".off")
