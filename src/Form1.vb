@@ -167,7 +167,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub lngchange()
         'KONTROLA A NAČTENÍ LOKACE
-        My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\D3Dbooster")
+        My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\D3Dbooster").Close()
         lng_select_external = True
         lng_select.Enabled = False
         Try
@@ -191,7 +191,7 @@ Partial Public Class Form1
             ' again.
             Try
                 Dim rkkeyy As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\D3Dbooster", True)
-                rkkeyy.DeleteValue("Language")
+                rkkeyy.DeleteValue("Language", False)
                 rkkeyy.Close()
             Catch ex As Exception
 
@@ -307,7 +307,7 @@ Partial Public Class Form1
     ''' and the program's key must exist before the GetValue reads.
     ''' </summary>
     Private Sub OptimizeTask()
-        My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\D3Dbooster") 'DŮLEŽITÉ KVŮLI KONTROLE
+        My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\D3Dbooster").Close() 'DŮLEŽITÉ KVŮLI KONTROLE
 
         'KONTROLA A NAČTENÍ LOKACE
         Call lngchange()
