@@ -16,6 +16,10 @@ Partial Public Class Form1
     Dim stopaeronow As System.Threading.Thread
     Dim ovrstarter As System.Threading.Thread
     Dim startaeronow As System.Threading.Thread
+    ' The last update download started, so that turning update checks off can stop it.
+    Dim updth As System.Threading.Thread
+    ' Only one update download at a time: they all write and read the same file.
+    Dim stahovanizamek As New Object
     ''' <summary>
     ''' Relaunches used by kontrol_Tick. It is reset to 0 only in OptimizeTask, so the four retries
     ''' are shared by the whole session, including relaunches after the helper exits.
@@ -336,7 +340,6 @@ Partial Public Class Form1
 
         'PŘI POUŽITÍ PO SPUŠTĚNÍ OPTIMALIZACE SPUSTÍ TAKÉ KONTROLU AKTUALIZACÍ POKUD JE MÍT POVOLENO
         If chupdt Then
-            Dim updth As System.Threading.Thread
             updth = New System.Threading.Thread(AddressOf update_dwn)
             updth.IsBackground = True
             updth.Start()
@@ -603,7 +606,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub checkupdate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim updth As System.Threading.Thread
         If checkupdate.Checked = True Then
             Try
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\D3Dbooster", _
@@ -824,41 +826,45 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Runs on worker threads. It fills novaverze and novinky, which updater_Tick reads.
+    ''' Runs on worker threads, one at a time. It fills novaverze and novinky, which updater_Tick
+    ''' reads.
     ''' </summary>
     Public Sub update_dwn()
-        stahovaniupdatujizbezi = True
-        Try
-            apppath = New System.IO.FileInfo(System.Windows.Forms.Application.ExecutablePath).DirectoryName
-            ' Deleting first means a failed download cannot leave an older file behind to be read.
-            My.Computer.FileSystem.DeleteFile(apppath + "\d3dboostercheck.ini")
-        Catch ex As Exception
+        SyncLock stahovanizamek
+            stahovaniupdatujizbezi = True
+            Try
+                apppath = New System.IO.FileInfo(System.Windows.Forms.Application.ExecutablePath).DirectoryName
+                ' Deleting first means a failed download cannot leave an older file behind to be
+                ' read.
+                My.Computer.FileSystem.DeleteFile(apppath + "\d3dboostercheck.ini")
+            Catch ex As Exception
 
-        End Try
-        Try
-            apppath = New System.IO.FileInfo(System.Windows.Forms.Application.ExecutablePath).DirectoryName
-            My.Computer.Network.DownloadFile("http://selrevan.cz/update_info/d3dboostercheck.ini", apppath & "\d3dboostercheck.ini")
-        Catch ex As Exception
+            End Try
+            Try
+                apppath = New System.IO.FileInfo(System.Windows.Forms.Application.ExecutablePath).DirectoryName
+                My.Computer.Network.DownloadFile("http://selrevan.cz/update_info/d3dboostercheck.ini", apppath & "\d3dboostercheck.ini")
+            Catch ex As Exception
 
-        End Try
-        Try
+            End Try
+            Try
 
-            Dim update As IniFile = New IniFile(apppath & "\d3dboostercheck.ini")
-            ' A missing version defaults to the running version, so no file or no key means no
-            ' update is offered.
-            novaverze = update.GetString("Setting", "version", My.Application.Info.Version.ToString)
-            ' novinky follows the current lang. When lang is neither language, it keeps its
-            ' previous value.
-            If lang = "Czech" Then
-                novinky = update.GetString("Setting", "news", "CHYBA")
-            ElseIf lang = "English" Then
-                novinky = update.GetString("Setting", "news_English", "N/A")
-            End If
-        Catch ex As Exception
+                Dim update As IniFile = New IniFile(apppath & "\d3dboostercheck.ini")
+                ' A missing version defaults to the running version, so no file or no key means no
+                ' update is offered.
+                novaverze = update.GetString("Setting", "version", My.Application.Info.Version.ToString)
+                ' novinky follows the current lang. When lang is neither language, it keeps its
+                ' previous value.
+                If lang = "Czech" Then
+                    novinky = update.GetString("Setting", "news", "CHYBA")
+                ElseIf lang = "English" Then
+                    novinky = update.GetString("Setting", "news_English", "N/A")
+                End If
+            Catch ex As Exception
 
-        End Try
-        ' This is reset even when the download failed, so the next 5-minute tick can try again.
-        stahovaniupdatujizbezi = False
+            End Try
+            ' This is reset even when the download failed, so the next 5-minute tick can try again.
+            stahovaniupdatujizbezi = False
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -868,7 +874,6 @@ Partial Public Class Form1
     Private Sub updater_downloader_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updater_downloader.Tick
         If update_ne = False Then
             If stahovaniupdatujizbezi = False Then
-                Dim updth As System.Threading.Thread
                 updth = New System.Threading.Thread(AddressOf update_dwn)
                 updth.IsBackground = True
                 updth.Start()
@@ -1026,7 +1031,6 @@ Partial Public Class Form1
 
 
     Private Sub checkupdate_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim updth As System.Threading.Thread
         If checkupdate.Checked = True Then
             Try
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\D3Dbooster", _
@@ -1120,7 +1124,6 @@ Partial Public Class Form1
     ''' and restarts both timers, with updater at 2000 ms.
     ''' </summary>
     Private Sub checkupdate_CheckedChanged_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkupdate.CheckedChanged
-        Dim updth As System.Threading.Thread
         If checkupdate.Checked = True Then
             Try
                 My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\D3Dbooster", _
