@@ -69,7 +69,6 @@ Partial Public Class Form1
     Const CS_DROPSHADOW = &H20000
     Private sAppName$
     Private sAppPath$
-    Public endeall As System.Threading.Thread
 
     ''' <summary>
     ''' The form has no border, so a left press on it is passed to Windows as a press on the caption

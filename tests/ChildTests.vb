@@ -35,7 +35,7 @@ Public Class ChildTests
     <Test>
     Public Sub ExitDeletesTheDirect3DValuesEndsTheHelperAndStartsAeroAgain()
         Using program As New Child(Child.Value("Language", "English") & Child.Value("KillAero", 1) & Child.Value("CheckUpdates", 0))
-            Assert.That(WaitFor(Function() Helpers() > 0 AndAlso File.Exists(Uxsms) AndAlso File.ReadAllText(Uxsms) = "stopped"), "start-up")
+            Assert.That(StartedUp(program) AndAlso WaitFor(Function() File.Exists(Uxsms) AndAlso File.ReadAllText(Uxsms) = "stopped"), "start-up")
             Child.Click(466, 370)
             Child.Keys("^D3Dbooster: Exit$", "shift+Tab space")
             Assert.That(program.Ended(), "the program did not end")
