@@ -6,8 +6,8 @@ Partial Public Class updateready
         AddHandler OK_Button.Click, AddressOf OK_Button_Click
     End Sub
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        actual_ver.Text = String.Format(My.Application.Info.Version.ToString)
+    Private Sub updateready_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        actual_ver.Text = My.Application.Info.Version.ToString
         new_ver.Text = Form1.novaverze
         new_news.Text = Form1.novinky
     End Sub
