@@ -72,12 +72,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The form has no border, so a left press on it is passed to Windows as a press on the caption
-    ''' (WM_NCLBUTTONDOWN with HTCAPTION, 2). This lets the window be dragged. Capture must be
+    ''' (WM_NCLBUTTONDOWN with HTCAPTION). This lets the window be dragged. Capture must be
     ''' released first, or the form keeps the mouse and the drag never starts.
     ''' </summary>
     Private Overloads Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
         Me.Capture = False
-        Me.DefWndProc(Message.Create(Me.Handle, WM_NCLBUTTONDOWN, 2, IntPtr.Zero))
+        Me.DefWndProc(Message.Create(Me.Handle, WM_NCLBUTTONDOWN, HTCAPTION, IntPtr.Zero))
     End Sub
 
 
@@ -1302,7 +1302,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub logo_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles logo.MouseDown
         Me.logo.Capture = False
-        Me.DefWndProc(Message.Create(Me.Handle, WM_NCLBUTTONDOWN, 2, IntPtr.Zero))
+        Me.DefWndProc(Message.Create(Me.Handle, WM_NCLBUTTONDOWN, HTCAPTION, IntPtr.Zero))
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
