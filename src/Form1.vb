@@ -228,7 +228,7 @@ Partial Public Class Form1
             If Not langchck.GetString("Language_INI", "check", "NOT_FOUND") = "0x215" Then langerror = True
             If langerror Then
                 NotifyIcon1.Visible = False
-                Dim jazyk_err As MsgBoxResult = MsgBox("Porušený či nesprávný soubor Language.dat. / Bad or corrupted file Language.dat!", MsgBoxStyle.Critical, "D3Dbooster: Kritická chyba / Critical error")
+                MsgBox("Porušený či nesprávný soubor Language.dat. / Bad or corrupted file Language.dat!", MsgBoxStyle.Critical, "D3Dbooster: Kritická chyba / Critical error")
                 End
             End If
             'VÍCE KONEC KONTROLY
@@ -298,7 +298,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             NotifyIcon1.Visible = False
-            Dim jazyk_err2 As MsgBoxResult = MsgBox("Chyba při čtení souboru Language.dat. / Error when reading file Language.dat!", MsgBoxStyle.Critical, "D3Dbooster: Kritická chyba / Critical error")
+            MsgBox("Chyba při čtení souboru Language.dat. / Error when reading file Language.dat!", MsgBoxStyle.Critical, "D3Dbooster: Kritická chyba / Critical error")
         End Try
         ' The combo box is re-enabled only after every string has been loaded.
         lng_select_external = False
@@ -737,7 +737,7 @@ Partial Public Class Form1
             Me.Activate()
             ovr_status.Text = ovr_critical_error_label
             ovr_status.ForeColor = Color.Red
-            Dim ovrmsgbox As MsgBoxResult = MsgBox(ovrmsg_label, MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, ovrmsg_title_label)
+            MsgBox(ovrmsg_label, MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, ovrmsg_title_label)
         End If
     End Sub
     ''' <summary>
