@@ -20,10 +20,6 @@ Public Class ChildTests
         Harness.KillHelpers()
     End Sub
 
-    Private Shared Function Helpers() As Integer
-        Return Process.GetProcessesByName("D3DOverrider").Length
-    End Function
-
     Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
         For i As Integer = 1 To 100
             If condition() Then Return True
@@ -46,13 +42,13 @@ Public Class ChildTests
 
     ''' <summary>The helper runs and the Direct3D values are stored.</summary>
     Private Shared Function StartedUp(ByVal program As Child) As Boolean
-        Return WaitFor(Function() Helpers() > 0 AndAlso program.Values("SOFTWARE\Microsoft\Direct3D").Contains("SoftwareOnly"))
+        Return WaitFor(Function() Harness.Helpers().Length > 0 AndAlso program.Values("SOFTWARE\Microsoft\Direct3D").Contains("SoftwareOnly"))
     End Function
 
     ''' <summary>The program cleaned up as it ended: no Direct3D value is left and no helper runs.</summary>
     Private Shared Sub CleanedUp(ByVal program As Child)
         Assert.That(program.Values("SOFTWARE\Microsoft\Direct3D"), [Does].Not.Contain("Disable").And.Not.Contain("Only"))
-        Assert.That(WaitFor(Function() Helpers() = 0), "the helper still runs")
+        Assert.That(WaitFor(Function() Harness.Helpers().Length = 0), "the helper still runs")
     End Sub
 
     <Test>

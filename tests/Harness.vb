@@ -42,6 +42,11 @@ Public Class Harness
         Directory.Delete(Root, True)
     End Sub
 
+    ''' <summary>The ids of the running helper processes.</summary>
+    Public Shared Function Helpers() As Integer()
+        Return Process.GetProcessesByName("D3DOverrider").Select(Function(p) p.Id).ToArray()
+    End Function
+
     ''' <summary>Ends every helper process, as the program's exit does.</summary>
     Public Shared Sub KillHelpers()
         For Each p As Process In Process.GetProcessesByName("D3DOverrider")

@@ -3,32 +3,28 @@ Imports System.IO
 Public Class HelperTests
     Inherits ProgramTest
 
-    Private Shared Function Helpers() As Integer()
-        Return Process.GetProcessesByName("D3DOverrider").Select(Function(p) p.Id).ToArray()
-    End Function
-
     <Test>
     Public Sub HelperIsLaunchedShownRunningAndLaunchedAgainAfterItExits()
         Dim f = Start()
-        Assert.That(Pump(Function() f.ovr_status.Text = "Running" AndAlso Helpers().Length > 0), "not running")
+        Assert.That(Pump(Function() f.ovr_status.Text = "Running" AndAlso Harness.Helpers().Length > 0), "not running")
         Assert.That(f.ovr_status.ForeColor, [Is].EqualTo(Color.Lime))
-        Dim prvni = Helpers()
+        Dim prvni = Harness.Helpers()
         ' Past one watchdog round the same single helper still runs.
         Pump(Function() False, 11)
-        Assert.That(Helpers(), [Is].EqualTo(prvni).And.Length.EqualTo(1))
+        Assert.That(Harness.Helpers(), [Is].EqualTo(prvni).And.Length.EqualTo(1))
         Assert.That(f.ovr_status.Text, [Is].EqualTo("Running"))
         Harness.KillHelpers()
-        Assert.That(Pump(Function() Helpers().Except(prvni).Any()), "not launched again")
+        Assert.That(Pump(Function() Harness.Helpers().Except(prvni).Any()), "not launched again")
         Assert.That(Pump(Function() f.ovr_status.Text = "Running"))
     End Sub
 
     <Test>
     Public Sub HelperThatExitsBeforeItIsWatchedIsLaunchedAgain()
         Start()
-        Assert.That(Pump(Function() Helpers().Length > 0), "not launched")
-        Dim prvni = Helpers()
+        Assert.That(Pump(Function() Harness.Helpers().Length > 0), "not launched")
+        Dim prvni = Harness.Helpers()
         Harness.KillHelpers()
-        Assert.That(Pump(Function() Helpers().Except(prvni).Any()), "not launched again")
+        Assert.That(Pump(Function() Harness.Helpers().Except(prvni).Any()), "not launched again")
     End Sub
 
     <Test>
@@ -46,7 +42,7 @@ Public Class HelperTests
             Assert.That(Pump(Function() hlaseni = 1), "no critical message")
             Assert.That(f.ovr_status.Text, [Is].EqualTo("Critical error"))
             Assert.That(f.ovr_status.ForeColor, [Is].EqualTo(Color.Red))
-            Assert.That(Helpers(), [Is].Empty)
+            Assert.That(Harness.Helpers(), [Is].Empty)
         Finally
             Directory.Move(slozka & ".off", slozka)
         End Try

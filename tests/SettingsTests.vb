@@ -72,7 +72,7 @@ Public Class WindowTests
         Assert.That(f.NotifyIcon1.Visible)
         ' Hiding to the tray does not run the start-up again: one helper is launched.
         Assert.That(Pump(Function() f.ovr_status.Text = "Running"))
-        Assert.That(Process.GetProcessesByName("D3DOverrider"), Has.Length.EqualTo(1))
+        Assert.That(Harness.Helpers(), Has.Length.EqualTo(1))
     End Sub
 
     <Test>
