@@ -44,7 +44,7 @@ Public Class Dialog2
             Return True
         Catch ex As Exception
             ' An error status still brings a response, which holds its connection until closed.
-            If TypeOf ex Is WebException Then CType(ex, WebException).Response?.Close()
+            TryCast(ex, WebException)?.Response?.Close()
             objWebReq = Nothing
             Return False
         End Try
